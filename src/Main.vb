@@ -203,7 +203,7 @@ Public Class Main
 
         ' Blank lines were removed beforehand, so output line n matches input line n. An empty
         ' input still gives one empty element, and one conversion is attempted on it.
-        Dim InputArray() As String = Split(Txt_Input.Text, Chr(13) & Chr(10))
+        Dim InputArray() As String = Split(Txt_Input.Text, Environment.NewLine)
 
         ' Any exception ends the loop at the failing line. Lines already converted stay in the
         ' output, and the click handler still logs completion.

@@ -105,6 +105,12 @@ Public Class Register
     End Sub
 #End Region
 
+#Region " Close "
+    Private Sub btn_Close_Click(sender As Object, e As EventArgs) Handles btn_Close.Click
+        Me.Close()
+    End Sub
+#End Region
+
 #Region " Label Clicks "
     Private Sub Lbl_ClickHere_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles Lbl_ClickHere.LinkClicked
         Process.Start("http://ixneren.atwebpages.com/coordinate-converter/")
