@@ -32,7 +32,6 @@ Partial Class About
         '
         'Btn_OK
         '
-        Me.Btn_OK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Btn_OK.Location = New System.Drawing.Point(197, 106)
         Me.Btn_OK.Name = "Btn_OK"
         Me.Btn_OK.Size = New System.Drawing.Size(75, 23)
