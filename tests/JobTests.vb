@@ -173,20 +173,22 @@ Public Class JobTests
         Assert.True(Form.RegisterToolStripMenuItem.Available)
     End Sub
 
-    Private Shared Sub EnterSerial(register As Register, ParamArray parts() As String)
+    ''' <summary>Opens Help > Register and types the four parts, checking that focus moves on.</summary>
+    Private Function EnterSerial(ParamArray parts() As String) As Register
+        Form.RegisterToolStripMenuItem.PerformClick()
+        Dim register = Global.CoordConverter.My.Forms.Register
         register.txt_1.Text = parts(0)
         Assert.Same(register.txt_2, register.ActiveControl)
         register.txt_2.Text = parts(1)
         register.txt_3.Text = parts(2)
         register.txt_4.Text = parts(3)
         Assert.Same(register.btn_Unlock, register.ActiveControl)
-    End Sub
+        Return register
+    End Function
 
     <Fact>
     Public Sub UnlistedSerialIsRefused()
-        Form.RegisterToolStripMenuItem.PerformClick()
-        Dim register = Global.CoordConverter.My.Forms.Register
-        EnterSerial(register, "ABCD", "EFGH", "IJKL", "MNOP")
+        Dim register = EnterSerial("ABCD", "EFGH", "IJKL", "MNOP")
         Assert.Equal("Try again", Answer(AddressOf register.btn_Unlock.PerformClick))
         Assert.False(Global.CoordConverter.My.Settings.IsReg)
         register.btn_Close.PerformClick()
@@ -195,9 +197,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub ListedSerialRegistersAndSkipsTrial()
-        Form.RegisterToolStripMenuItem.PerformClick()
-        Dim register = Global.CoordConverter.My.Forms.Register
-        EnterSerial(register, "X27N", "D3SW", "BWG4", "9F4S")
+        Dim register = EnterSerial("X27N", "D3SW", "BWG4", "9F4S")
         Assert.Equal("Success", Answer(AddressOf register.btn_Unlock.PerformClick))
         Assert.True(Global.CoordConverter.My.Settings.IsReg)
         Assert.Equal("X27N-D3SW-BWG4-9F4S", Global.CoordConverter.My.Settings.UserSerial)
