@@ -17,9 +17,12 @@ Friend Module TransverseMercator
     ReadOnly n As Double = f / (2 - f)
     ReadOnly e As Double = Math.Sqrt(f * (2 - f))
     ReadOnly bigA As Double = a / (1 + n) * (1 + n ^ 2 / 4 + n ^ 4 / 64)
-    ReadOnly alpha() As Double = {n / 2 - 2 * n ^ 2 / 3 + 5 * n ^ 3 / 16, 13 * n ^ 2 / 48 - 3 * n ^ 3 / 5, 61 * n ^ 3 / 240}
-    ReadOnly beta() As Double = {n / 2 - 2 * n ^ 2 / 3 + 37 * n ^ 3 / 96, n ^ 2 / 48 + n ^ 3 / 15, 17 * n ^ 3 / 480}
-    ReadOnly delta() As Double = {2 * n - 2 * n ^ 2 / 3 - 2 * n ^ 3, 7 * n ^ 2 / 3 - 8 * n ^ 3 / 5, 56 * n ^ 3 / 15}
+    ReadOnly alpha() As Double = {n / 2 - 2 * n ^ 2 / 3 + 5 * n ^ 3 / 16 + 41 * n ^ 4 / 180, 13 * n ^ 2 / 48 - 3 * n ^ 3 / 5 + 557 * n ^ 4 / 1440,
+                                   61 * n ^ 3 / 240 - 103 * n ^ 4 / 140, 49561 * n ^ 4 / 161280}
+    ReadOnly beta() As Double = {n / 2 - 2 * n ^ 2 / 3 + 37 * n ^ 3 / 96 - n ^ 4 / 360, n ^ 2 / 48 + n ^ 3 / 15 - 437 * n ^ 4 / 1440,
+                                  17 * n ^ 3 / 480 - 37 * n ^ 4 / 840, 4397 * n ^ 4 / 161280}
+    ReadOnly delta() As Double = {2 * n - 2 * n ^ 2 / 3 - 2 * n ^ 3 + 116 * n ^ 4 / 45, 7 * n ^ 2 / 3 - 8 * n ^ 3 / 5 - 227 * n ^ 4 / 45,
+                                   56 * n ^ 3 / 15 - 136 * n ^ 4 / 35, 4279 * n ^ 4 / 630}
     Friend Const Bands As String = "CDEFGHJKLMNPQRSTUVWXX"
 
     Function Atanh(x As Double) As Double
@@ -36,7 +39,7 @@ Friend Module TransverseMercator
         Dim t As Double = Math.Sinh(Atanh(Math.Sin(phi)) - e * Atanh(e * Math.Sin(phi)))
         Dim xi As Double = Math.Atan2(t, Math.Cos(lam)), eta As Double = Atanh(Math.Sin(lam) / Math.Sqrt(1 + t * t))
         Dim x As Double = eta, y As Double = xi
-        For j = 1 To 3
+        For j = 1 To 4
             x += alpha(j - 1) * Math.Cos(2 * j * xi) * Math.Sinh(2 * j * eta)
             y += alpha(j - 1) * Math.Sin(2 * j * xi) * Math.Cosh(2 * j * eta)
         Next
@@ -47,12 +50,12 @@ Friend Module TransverseMercator
     Function Inverse(zone As Integer, south As Boolean, easting As Double, northing As Double) As Double()
         Dim xi As Double = (northing - If(south, 10000000, 0)) / (k0 * bigA), eta As Double = (easting - 500000) / (k0 * bigA)
         Dim xi1 As Double = xi, eta1 As Double = eta
-        For j = 1 To 3
+        For j = 1 To 4
             xi1 -= beta(j - 1) * Math.Sin(2 * j * xi) * Math.Cosh(2 * j * eta)
             eta1 -= beta(j - 1) * Math.Cos(2 * j * xi) * Math.Sinh(2 * j * eta)
         Next
         Dim chi As Double = Math.Asin(Math.Sin(xi1) / Math.Cosh(eta1)), phi As Double = chi
-        For j = 1 To 3
+        For j = 1 To 4
             phi += delta(j - 1) * Math.Sin(2 * j * chi)
         Next
         Return {phi * 180 / Math.PI, (CentralMeridian(zone) + Math.Atan2(Math.Sinh(eta1), Math.Cos(xi1))) * 180 / Math.PI}
