@@ -286,6 +286,7 @@ Public Class Main
         txtGEOREF.Text = ""
         GV_Lat.Text = ""
         GV_Lon.Text = ""
+        txtMGRS.Text = ""
 
     End Sub
 

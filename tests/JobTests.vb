@@ -71,7 +71,7 @@ Public Class JobTests
 
     <Fact>
     Public Sub UtmBatchToMgrs()
-        Assert.Equal({"19T GL 12345 12345", "19H CS 12345 67890"}, Convert("UTM", "MGRS", "19T 712345 5012345", "", "19H 312345 5667890"))
+        Assert.Equal({"19T GL 12345 12345", "33U VP 04800 19500"}, Convert("UTM", "MGRS", "19T 712345 5012345", "", "33U 404800 5319500"))
     End Sub
 
     <Fact>
@@ -97,8 +97,8 @@ Public Class JobTests
     ''' <summary>Each converter swallows its own exception, so the bad line comes out empty.</summary>
     <Fact>
     Public Sub MalformedLineComesOutEmpty()
-        Dim out = Convert("MGRS", "LatLon-DD", "19T GL 12345 12345", "not a grid", "19H CS 12345 67890")
-        Assert.Equal({"45.2325536, -66.2948172", "", "-39.1179588, -71.170625"}, out)
+        Dim out = Convert("UTM", "MGRS", "19T 712345 5012345", "19T 7123", "19H 312345 5667890")
+        Assert.Equal({"19T GL 12345 12345", "", "19H CS 12345 67890"}, out)
         Assert.Equal({"Converting 3 / 3...", "Conversion complete."}, Logged(2))
     End Sub
 
