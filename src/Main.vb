@@ -205,8 +205,8 @@ Public Class Main
         ' input still gives one empty element, and one conversion is attempted on it.
         Dim InputArray() As String = Split(Txt_Input.Text, Environment.NewLine)
 
-        ' Any exception ends the loop at the failing line. Lines already converted stay in the
-        ' output, and the click handler still logs completion.
+        ' Any exception ends the loop at the failing line and is logged to the console. Lines
+        ' already converted stay in the output, and the click handler still logs completion.
         Try
 
             Dim numbOfLines As Integer
@@ -250,8 +250,9 @@ Public Class Main
 
             Next
 
-        Catch
-            'Nothing
+        Catch ex As Exception
+            Dim msg As String = ("Conversion stopped: " & ex.Message)
+            Send2Console(msg)
         End Try
 
     End Sub
