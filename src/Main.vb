@@ -156,40 +156,40 @@ Public Class Main
 
     Public Sub BatchConverter()
 
-        Dim cb_input_str As TextBox = Nothing
-        Dim cb_output_str As TextBox = Nothing
+        Dim inputTextBox As TextBox = Nothing
+        Dim outputTextBox As TextBox = Nothing
 
         'if else statement here to determine which function to select
         If Cb_Input.SelectedIndex = 4 Then
-            cb_input_str = txtMGRS
+            inputTextBox = txtMGRS
         End If
         If Cb_Input.SelectedIndex = 3 Then
-            cb_input_str = txtUTM
+            inputTextBox = txtUTM
         End If
         If Cb_Input.SelectedIndex = 2 Then
-            cb_input_str = txtDMS
+            inputTextBox = txtDMS
         End If
         If Cb_Input.SelectedIndex = 1 Then
-            cb_input_str = TxtDecimal
+            inputTextBox = TxtDecimal
         End If
         If Cb_Input.SelectedIndex = 0 Then
-            cb_input_str = txtUSMTF
+            inputTextBox = txtUSMTF
         End If
 
         If Cb_Output.SelectedIndex = 4 Then
-            cb_output_str = txtMGRS
+            outputTextBox = txtMGRS
         End If
         If Cb_Output.SelectedIndex = 3 Then
-            cb_output_str = txtUTM
+            outputTextBox = txtUTM
         End If
         If Cb_Output.SelectedIndex = 2 Then
-            cb_output_str = txtDMS
+            outputTextBox = txtDMS
         End If
         If Cb_Output.SelectedIndex = 1 Then
-            cb_output_str = TxtDecimal
+            outputTextBox = TxtDecimal
         End If
         If Cb_Output.SelectedIndex = 0 Then
-            cb_output_str = txtUSMTF
+            outputTextBox = txtUSMTF
         End If
 
         '================================================================================
@@ -198,7 +198,7 @@ Public Class Main
         If Cb_Input.SelectedIndex = 0 Then
             ' This strips spaces from the whole input box before splitting, so the user sees the
             ' edited text.
-            Txt_Input.Text = Replace(Txt_Input.Text, Chr(32), "")
+            Txt_Input.Text = Replace(Txt_Input.Text, " ", "")
         End If
 
         ' Blank lines were removed beforehand, so output line n matches input line n. An empty
@@ -209,49 +209,46 @@ Public Class Main
         ' already converted stay in the output, and the click handler still logs completion.
         Try
 
-            Dim numbOfLines As Integer
-            For numbOfLines = 0 To UBound(InputArray)
+            Dim lineIndex As Integer
+            For lineIndex = 0 To UBound(InputArray)
 
                 ClearCoordTxts()
 
-                cb_input_str.Text = InputArray(numbOfLines)
+                inputTextBox.Text = InputArray(lineIndex)
 
                 If Cb_Input.SelectedIndex = 4 Then
-                    MGRSconvert(InputArray(numbOfLines))
+                    MGRSconvert(InputArray(lineIndex))
                 End If
                 If Cb_Input.SelectedIndex = 3 Then
-                    UTMconvert(InputArray(numbOfLines))
+                    UTMconvert(InputArray(lineIndex))
                 End If
                 If Cb_Input.SelectedIndex = 2 Then
-                    DMSconvert(InputArray(numbOfLines))
+                    DMSconvert(InputArray(lineIndex))
                 End If
                 If Cb_Input.SelectedIndex = 1 Then
-                    LLconvert(InputArray(numbOfLines))
+                    LLconvert(InputArray(lineIndex))
                 End If
                 If Cb_Input.SelectedIndex = 0 Then
-                    USMTFconvert(InputArray(numbOfLines))
+                    USMTFconvert(InputArray(lineIndex))
                 End If
 
-                ' When both combos pick the same format, this is the same box that received the
-                ' raw line.
-                Dim b As String = cb_output_str.Text
-
-                ' The first line replaces the output box instead of appending, so each run
-                ' overwrites the previous result.
-                If numbOfLines = 0 Then
-                    Txt_Output.Text = (b)
+                ' When both combos pick the same format, outputTextBox is the box that received the
+                ' raw line. The first line replaces the output box instead of appending, so each
+                ' run overwrites the previous result.
+                If lineIndex = 0 Then
+                    Txt_Output.Text = outputTextBox.Text
                 Else
-                    Txt_Output.Text = (Txt_Output.Text & (Chr(13) & Chr(10)) & (b))
+                    Txt_Output.Text = Txt_Output.Text & vbCrLf & outputTextBox.Text
                 End If
 
                 ' With ten lines, the third pass logs "Converting 3 / 10...".
-                Dim msg As String = ("Converting " & (numbOfLines + 1) & " / " & (UBound(InputArray) + 1) & "...")
+                Dim msg As String = "Converting " & (lineIndex + 1) & " / " & (UBound(InputArray) + 1) & "..."
                 Send2Console(msg)
 
             Next
 
         Catch ex As Exception
-            Dim msg As String = ("Conversion stopped: " & ex.Message)
+            Dim msg As String = "Conversion stopped: " & ex.Message
             Send2Console(msg)
         End Try
 
