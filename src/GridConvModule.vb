@@ -8,9 +8,9 @@ Module GridConvModule
         Try
             Grid = Main.txtMGRS.Text 'updates the variable to be the text value from the form
             Grid = Replace(Main.txtMGRS.Text, " ", "") 'removes space characters from the variable
-            Dim BL1 As String = (New DotNetCoords.MGRSRef(Grid).ToLatLng.ToDMSString).ToString 'converts the MGRS to a LatLng
-            Main.txtDMS.Text = BL1 'fills in the DMS textbox
-            Main.txtUSMTF.Text = BL1 'fills in the USMTF textbox
+            Dim FillDMS As String = New DotNetCoords.MGRSRef(Grid).ToLatLng.ToDMSString 'converts the MGRS to a LatLng
+            Main.txtDMS.Text = FillDMS 'fills in the DMS textbox
+            Main.txtUSMTF.Text = FillDMS 'fills in the USMTF textbox
             DMSReformat() 'to fill in the gridviews
             Dim GVLat As String = (New DotNetCoords.MGRSRef(Grid).ToLatLng.Latitude).ToString 'creates a variable from the conversion
             Dim GVLon As String = (New DotNetCoords.MGRSRef(Grid).ToLatLng.Longitude).ToString 'creates a variable from the conversion
@@ -21,12 +21,12 @@ Module GridConvModule
             GVLat = Math.Truncate(GVLat * 10000000) / 10000000 'truncates the Lat value to 7 digits.
             GVLon = Math.Truncate(GVLon * 10000000) / 10000000 'truncates the Lon value to 7 digits.
             Main.TxtDecimal.Text = GVLat & ", " & GVLon 'fills in the DEC textbox
-            Dim U1 As String = (New DotNetCoords.MGRSRef(Grid).ToUTMRef.ToString) 'converts MGRS to UTM
-            Main.txtUTM.Text = U1 'fills in the UTM textbox
+            Dim FillUTM As String = New DotNetCoords.MGRSRef(Grid).ToUTMRef.ToString 'converts MGRS to UTM
+            Main.txtUTM.Text = FillUTM 'fills in the UTM textbox
             ' txtUSMTF must already hold the DMS string, because MakeUSMTF rebuilds it from that
             ' text.
             MakeUSMTF() 'fills in the USMTF textbox to match the DMS
-            Dim GridMGRS As String = (Grid)
+            Dim GridMGRS As String = Grid
             ' Spaces go back in at 3, 6 and 12 of the stripped text, each index counting the
             ' spaces already added: "18SUJ2337106519" becomes "18S UJ 23371 06519".
             GridMGRS = GridMGRS.Insert(3, " ")
@@ -42,10 +42,10 @@ Module GridConvModule
             Grid = Replace(Grid, " ", "") 'first strip out all the spaces
             Main.txtUTM.SelectionStart = Main.txtUTM.TextLength 'makes the cursor go to the end of the text
             Dim GridUTM As String = Grid
-            Dim Zone As New Integer
-            Dim Polar As New Char
-            Dim Easting As New Double
-            Dim Northing As New Double
+            Dim Zone As Integer
+            Dim Band As Char
+            Dim Easting As Double
+            Dim Northing As Double
             Dim GVLat As String
             Dim GVLon As String
             Dim FillMGRS As String
@@ -53,11 +53,11 @@ Module GridConvModule
             ' digits, seven northing digits. For example, "18S3235964306253" gives zone 18, band
             ' S, easting 323596 and northing 4306253.
             Zone = CInt(GridUTM.Chars(0) + GridUTM.Chars(1))
-            Polar = GridUTM.Chars(2)
+            Band = GridUTM.Chars(2)
             Easting = CDbl(GridUTM.Chars(3) + GridUTM.Chars(4) + GridUTM.Chars(5) + GridUTM.Chars(6) + GridUTM.Chars(7) + GridUTM.Chars(8))
             Northing = CDbl(GridUTM.Chars(9) + GridUTM.Chars(10) + GridUTM.Chars(11) + GridUTM.Chars(12) + GridUTM.Chars(13) + GridUTM.Chars(14) + GridUTM.Chars(15))
-            GVLat = (New DotNetCoords.UTMRef(Zone, Polar, Easting, Northing).ToLatLng.Latitude) 'converts to latlng
-            GVLon = (New DotNetCoords.UTMRef(Zone, Polar, Easting, Northing).ToLatLng.Longitude) 'converts to latlng
+            GVLat = New DotNetCoords.UTMRef(Zone, Band, Easting, Northing).ToLatLng.Latitude 'converts to latlng
+            GVLon = New DotNetCoords.UTMRef(Zone, Band, Easting, Northing).ToLatLng.Longitude 'converts to latlng
             Main.GV_Lat.Text = GVLat 'fills in the Lat gridview text
             Main.GV_Lon.Text = GVLon 'fills in the Lon gridview text
             GVLat = Math.Truncate(GVLat * 10000000) / 10000000 'truncates the Lat value to 7 digits.
@@ -68,7 +68,7 @@ Module GridConvModule
             Main.txtDMS.Text = GridDMS 'fills the DMS textbox
             Main.txtUSMTF.Text = GridDMS 'fills the USMTF textbox
             DMSReformat() 'fills the gridviews
-            FillMGRS = (New DotNetCoords.UTMRef(Zone, Polar, Easting, Northing).ToLatLng.ToMGRSRef.ToString) 'to add the MGRS value
+            FillMGRS = New DotNetCoords.UTMRef(Zone, Band, Easting, Northing).ToLatLng.ToMGRSRef.ToString 'to add the MGRS value
             FillMGRS = FillMGRS.Insert(3, " ")
             FillMGRS = FillMGRS.Insert(6, " ")
             FillMGRS = FillMGRS.Insert(12, " ")
@@ -94,24 +94,24 @@ Module GridConvModule
             Dim d2 As String = arrGridDMS(4)
             Dim m2 As String = arrGridDMS(5)
             Dim s2 As String = arrGridDMS(6)
-            Dim BLLat As String = arrGridDMS(3)
-            Dim BLLon As String = arrGridDMS(7)
-            Dim NorthSouth As New DotNetCoords.NorthSouth
+            Dim LatHemisphere As String = arrGridDMS(3)
+            Dim LonHemisphere As String = arrGridDMS(7)
+            Dim NorthSouth As DotNetCoords.NorthSouth
             Dim GVLat As String
             Dim GVLon As String
             Dim FillUTM As String
             Dim FillMGRS As String
-            Dim EastWest As New DotNetCoords.EastWest
+            Dim EastWest As DotNetCoords.EastWest
             ' A letter other than N or S here, or E or W below, leaves the enum at its default
             ' value.
-            If BLLat = "N" Then
+            If LatHemisphere = "N" Then
                 NorthSouth = DotNetCoords.NorthSouth.North
-            ElseIf BLLat = "S" Then
+            ElseIf LatHemisphere = "S" Then
                 NorthSouth = DotNetCoords.NorthSouth.South
             End If
-            If BLLon = "E" Then
+            If LonHemisphere = "E" Then
                 EastWest = DotNetCoords.EastWest.East
-            ElseIf BLLon = "W" Then
+            ElseIf LonHemisphere = "W" Then
                 EastWest = DotNetCoords.EastWest.West
             End If
             ' The longitude parts are passed as strings and converted implicitly.
@@ -123,12 +123,12 @@ Module GridConvModule
             GVLat = Math.Truncate(GVLat * 10000000) / 10000000 'truncates the Lat value to 7 digits.
             GVLon = Math.Truncate(GVLon * 10000000) / 10000000 'truncates the Lon value to 7 digits.
             Main.TxtDecimal.Text = GVLat & ", " & GVLon
-            FillMGRS = (New DotNetCoords.LatLng(CInt(d1), CInt(m1), CDbl(s1), NorthSouth, d2, m2, s2, EastWest).ToMGRSRef.ToString)
+            FillMGRS = New DotNetCoords.LatLng(CInt(d1), CInt(m1), CDbl(s1), NorthSouth, d2, m2, s2, EastWest).ToMGRSRef.ToString
             FillMGRS = FillMGRS.Insert(3, " ")
             FillMGRS = FillMGRS.Insert(6, " ")
             FillMGRS = FillMGRS.Insert(12, " ")
             Main.txtMGRS.Text = FillMGRS
-            FillUTM = (New DotNetCoords.LatLng(CInt(d1), CInt(m1), CDbl(s1), NorthSouth, d2, m2, s2, EastWest).ToUtmRef.ToString)
+            FillUTM = New DotNetCoords.LatLng(CInt(d1), CInt(m1), CDbl(s1), NorthSouth, d2, m2, s2, EastWest).ToUtmRef.ToString
             Main.txtUTM.Text = FillUTM
             ' The DMS written for USMTF comes from the decimal values, not from the typed
             ' components.
@@ -148,17 +148,17 @@ Module GridConvModule
             Dim LLsplit() As String = Main.TxtDecimal.Text.Split(New Char() {","c}) 'variable that splits up the decimal latlon string
             Dim GVLat As String = LLsplit(0)
             Dim GVLon As String = LLsplit(1)
-            FillMGRS = (New DotNetCoords.LatLng(CDbl(GVLat), CDbl(GVLon)).ToMGRSRef.ToString) 'converts to latlng
+            FillMGRS = New DotNetCoords.LatLng(CDbl(GVLat), CDbl(GVLon)).ToMGRSRef.ToString 'converts to latlng
             FillMGRS = FillMGRS.Insert(3, " ")
             FillMGRS = FillMGRS.Insert(6, " ")
             FillMGRS = FillMGRS.Insert(12, " ")
             Main.txtMGRS.Text = FillMGRS
-            Dim FillUTM As String = (New DotNetCoords.LatLng(CDbl(GVLat), CDbl(GVLon)).ToUtmRef.ToString)
+            Dim FillUTM As String = New DotNetCoords.LatLng(CDbl(GVLat), CDbl(GVLon)).ToUtmRef.ToString
             Main.txtUTM.Text = FillUTM
-            Dim FillDMS As String = (New DotNetCoords.LatLng(CDbl(GVLat), CDbl(GVLon)).ToDMSString)
+            Dim FillDMS As String = New DotNetCoords.LatLng(CDbl(GVLat), CDbl(GVLon)).ToDMSString
             Main.txtDMS.Text = FillDMS
             DMSReformat() 'fills the gridviews
-            Dim FillUSMTF As String = (New DotNetCoords.LatLng(CDbl(GVLat), CDbl(GVLon)).ToDMSString)
+            Dim FillUSMTF As String = New DotNetCoords.LatLng(CDbl(GVLat), CDbl(GVLon)).ToDMSString
             Main.txtUSMTF.Text = FillUSMTF
             MakeUSMTF() 'run the USMTFreformat module
         Catch
@@ -177,22 +177,22 @@ Module GridConvModule
             Dim d2 As String = Grid.Substring(7, 3)
             Dim m2 As String = Grid.Substring(10, 2)
             Dim s2 As String = Grid.Substring(12, 2)
-            Dim BLLat As String = Grid.Substring(6, 1)
-            Dim BLLon As String = Grid.Substring(14, 1)
-            Dim NorthSouth As New DotNetCoords.NorthSouth
+            Dim LatHemisphere As String = Grid.Substring(6, 1)
+            Dim LonHemisphere As String = Grid.Substring(14, 1)
+            Dim NorthSouth As DotNetCoords.NorthSouth
             Dim GVLat As String
             Dim GVLon As String
             Dim FillUTM As String
             Dim FillMGRS As String
-            Dim EastWest As New DotNetCoords.EastWest
-            If BLLat = "N" Then
+            Dim EastWest As DotNetCoords.EastWest
+            If LatHemisphere = "N" Then
                 NorthSouth = DotNetCoords.NorthSouth.North
-            ElseIf BLLat = "S" Then
+            ElseIf LatHemisphere = "S" Then
                 NorthSouth = DotNetCoords.NorthSouth.South
             End If
-            If BLLon = "E" Then
+            If LonHemisphere = "E" Then
                 EastWest = DotNetCoords.EastWest.East
-            ElseIf BLLon = "W" Then
+            ElseIf LonHemisphere = "W" Then
                 EastWest = DotNetCoords.EastWest.West
             End If
             GVLat = (New DotNetCoords.LatLng(CInt(d1), CInt(m1), CDbl(s1), NorthSouth, d2, m2, s2, EastWest).Latitude).ToString 'converts to latlng
@@ -202,12 +202,12 @@ Module GridConvModule
             GVLat = Math.Truncate(GVLat * 10000000) / 10000000 'truncates the Lat value to 7 digits.
             GVLon = Math.Truncate(GVLon * 10000000) / 10000000 'truncates the Lon value to 7 digits.
             Main.TxtDecimal.Text = GVLat & ", " & GVLon
-            FillMGRS = (New DotNetCoords.LatLng(CInt(d1), CInt(m1), CDbl(s1), NorthSouth, d2, m2, s2, EastWest).ToMGRSRef.ToString)
+            FillMGRS = New DotNetCoords.LatLng(CInt(d1), CInt(m1), CDbl(s1), NorthSouth, d2, m2, s2, EastWest).ToMGRSRef.ToString
             FillMGRS = FillMGRS.Insert(3, " ")
             FillMGRS = FillMGRS.Insert(6, " ")
             FillMGRS = FillMGRS.Insert(12, " ")
             Main.txtMGRS.Text = FillMGRS
-            FillUTM = (New DotNetCoords.LatLng(CInt(d1), CInt(m1), CDbl(s1), NorthSouth, d2, m2, s2, EastWest).ToUtmRef.ToString)
+            FillUTM = New DotNetCoords.LatLng(CInt(d1), CInt(m1), CDbl(s1), NorthSouth, d2, m2, s2, EastWest).ToUtmRef.ToString
             Main.txtUTM.Text = FillUTM
             Dim GridDMSLL As String = New DotNetCoords.LatLng(CInt(d1), CInt(m1), CDbl(s1), NorthSouth, d2, m2, s2, EastWest).ToDMSString 'converts to latlng
             Main.txtDMS.Text = GridDMSLL
@@ -241,42 +241,42 @@ Module GridConvModule
     Public Sub MakeUSMTF()
         Dim DMSvalue() As String = Main.txtUSMTF.Text.Split(New Char() {" "c}) 'breaks up the string into components
         ' The fraction of the seconds is dropped, not rounded, so 7.9 becomes "07".
-        Dim sec1dms() As String = DMSvalue(2).Split(New Char() {"."c}) 'sets a variable to the non-rounded value
-        Dim sec2dms() As String = DMSvalue(6).Split(New Char() {"."c}) 'sets a variable to the non-rounded value
+        Dim sec1dms() As String = DMSvalue(2).Split(New Char() {"."c}) 'splits off the fraction of the seconds
+        Dim sec2dms() As String = DMSvalue(6).Split(New Char() {"."c}) 'splits off the fraction of the seconds
         Dim s1 As String = Nothing
         Dim s2 As String = Nothing
-        If sec1dms(0).Length < 2 Then 'breaks up the string into components
-            s1 = "0" + sec1dms(0) 'sets a variable to the non-rounded value
+        If sec1dms(0).Length < 2 Then
+            s1 = "0" + sec1dms(0)
         Else
-            s1 = sec1dms(0) 'sets a variable to the non-rounded value
+            s1 = sec1dms(0)
         End If
-        If sec2dms(0).Length < 2 Then 'breaks up the string into components
-            s2 = "0" + sec2dms(0) 'sets a variable to the non-rounded value
+        If sec2dms(0).Length < 2 Then
+            s2 = "0" + sec2dms(0)
         Else
-            s2 = sec2dms(0) 'sets a variable to the non-rounded value
+            s2 = sec2dms(0)
         End If
-        Dim USMTF_Lat As String = DMSvalue(0)
-        Dim USMTF_Lon As String = DMSvalue(1)
-        Dim DMSRounded As String
-        Dim USMTF_LatDeg As String = DMSvalue(4)
-        Dim USMTF_LonDeg As String = DMSvalue(5)
+        Dim USMTF_LatDeg As String = DMSvalue(0)
+        Dim USMTF_LatMin As String = DMSvalue(1)
+        Dim USMTFjoined As String
+        Dim USMTF_LonDeg As String = DMSvalue(4)
+        Dim USMTF_LonMin As String = DMSvalue(5)
         ' Longitude degrees are padded to three digits and every other field to two, which keeps
         ' the fixed positions that USMTFconvert reads. "38 53 7.5 N 77 2 11.25 W" becomes
         ' "385307N0770211W".
-        If USMTF_LatDeg.Length < 3 Then
-            USMTF_LatDeg = USMTF_LatDeg.PadLeft(3, "0"c)
+        If USMTF_LonDeg.Length < 3 Then
+            USMTF_LonDeg = USMTF_LonDeg.PadLeft(3, "0"c)
         End If
-        If USMTF_Lat.Length < 2 Then
-            USMTF_Lat = "0" + USMTF_Lat
+        If USMTF_LatDeg.Length < 2 Then
+            USMTF_LatDeg = "0" + USMTF_LatDeg
         End If
-        If USMTF_Lon.Length < 2 Then
-            USMTF_Lon = "0" + USMTF_Lon
+        If USMTF_LatMin.Length < 2 Then
+            USMTF_LatMin = "0" + USMTF_LatMin
         End If
-        If USMTF_LonDeg.Length < 2 Then
-            USMTF_LonDeg = "0" + USMTF_LonDeg
+        If USMTF_LonMin.Length < 2 Then
+            USMTF_LonMin = "0" + USMTF_LonMin
         End If
-        DMSRounded = USMTF_Lat & USMTF_Lon & (s1) & DMSvalue(3) & USMTF_LatDeg & USMTF_LonDeg & (s2) & DMSvalue(7) 'joins everything back together
-        Main.txtUSMTF.Text = DMSRounded
+        USMTFjoined = USMTF_LatDeg & USMTF_LatMin & s1 & DMSvalue(3) & USMTF_LonDeg & USMTF_LonMin & s2 & DMSvalue(7) 'joins everything back together
+        Main.txtUSMTF.Text = USMTFjoined
     End Sub
 
 End Module
